@@ -253,9 +253,9 @@ Public Class frmBiblia
             txt = txt.Replace("&7", "î")
             txt = txt.Replace("&8", "Î")
 
-            ' Each verse is written as eight spaces, its number, ". ", the text and a carriage
-            ' return. Line feeds were already turned into spaces.
-            Me.RichTextBox1.Text = Me.RichTextBox1.Text & "        " & dr("Numar_Verset") & ". " & txt & Chr(13)
+            ' Each verse is written as eight spaces, its number, ". ", the text and a line break
+            ' (CR LF), so each verse stands on its own line. Line feeds were already turned into spaces.
+            Me.RichTextBox1.Text = Me.RichTextBox1.Text & "        " & dr("Numar_Verset") & ". " & txt & vbCrLf
         End While
         cmd.Dispose()
         conn.Close()
