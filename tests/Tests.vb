@@ -13,6 +13,8 @@ Module Tests
         Run("J4 chapter text, book and testament selection", AddressOf ChapterText)
         Run("J4 rules: verses above 12 and chapters above 11 decode", AddressOf DecodingAboveLimits)
         Run("J5 next and previous across books and testaments", AddressOf NextAndPrevious)
+        Run("J6 settings dialog shows this window's settings, typed", AddressOf SettingsDialog)
+        Run("J7 saving settings for one window only", AddressOf SaveSettings)
         Run("J8 window layout and window list", AddressOf WindowLayout)
         Run("J9 About dialog", AddressOf AboutDialog)
         Run("J10 Exit ends the program", AddressOf ExitEndsProgram)
@@ -198,6 +200,60 @@ Module Tests
         Check(tree.SelectedNode.FullPath = "Noul Testament\Matei\Capitolul 2", "previous into a collapsed book")
         tree.SelectedNode = Node(reader, "Noul Testament\Marcu\Capitolul 1")
         Check(Not reader.TSBNext.Enabled AndAlso reader.TSBPrevious.Enabled, "buttons on the last chapter")
+    End Sub
+
+    Function Settings(ByVal dialog As Form) As PropertyDescriptorCollection
+        Return TypeDescriptor.GetProperties(CType(dialog, frmSetariCarte).PropertyGrid1.SelectedObject)
+    End Function
+
+    Function Setting(ByVal dialog As Form, ByVal name As String) As Object
+        Return Settings(dialog)(name).GetValue(CType(dialog, frmSetariCarte).PropertyGrid1.SelectedObject)
+    End Function
+
+    Sub SettingsDialog()
+        ExecutSir("INSERT INTO tblAlteSetariCarte VALUES (2, 1, '255;0;0'), (1, 0, '255;0;0')")
+        Dim main As frmStartUp = StartMain()
+        OpenReader(main)
+        Dim reader As frmBiblia = OpenReader(main)
+        WithDialog(Sub() reader.FontToolStripMenuItem.PerformClick(),
+                   Sub(dialog)
+                       Dim grid As PropertyDescriptorCollection = Settings(dialog)
+                       Check(grid.Count = 6, "rows: " & grid.Count)
+                       Dim colour As PropertyDescriptor = grid("CuloareArboreText")
+                       Check(colour.PropertyType Is GetType(Color) AndAlso colour.Category = "Arbore" AndAlso colour.Description = "Culoarea textului din arbore", "colour row")
+                       Check(TypeOf colour.GetEditor(GetType(Drawing.Design.UITypeEditor)) Is Drawing.Design.ColorEditor, "colour editor")
+                       Check(CType(Setting(dialog, "CuloareArboreText"), Color).ToArgb = Color.Red.ToArgb, "the window's saved colour")
+                       Check(CType(Setting(dialog, "CuloareCarteText"), Color).ToArgb = Color.FromArgb(0, 0, 128).ToArgb, "the default colour")
+                       Dim font As PropertyDescriptor = grid("FontArbore")
+                       Check(font.PropertyType Is GetType(Font) AndAlso TypeOf font.GetEditor(GetType(Drawing.Design.UITypeEditor)) Is Drawing.Design.FontEditor, "font row")
+                       Check(Setting(dialog, "FontArbore").Bold AndAlso Setting(dialog, "FontArbore").SizeInPoints = 9, "the default font")
+                       CType(dialog, frmSetariCarte).Button2.PerformClick()
+                       Check(Not dialog.Visible, "Renunta left the dialog open")
+                   End Sub)
+    End Sub
+
+    Sub SaveSettings()
+        Dim main As frmStartUp = StartMain()
+        Dim reader As frmBiblia = OpenReader(main)
+        Dim other As frmBiblia = OpenReader(main)
+        WithDialog(Sub() reader.FontToolStripMenuItem.PerformClick(),
+                   Sub(dialog)
+                       Dim grid As PropertyDescriptorCollection = Settings(dialog)
+                       Dim bag As Object = CType(dialog, frmSetariCarte).PropertyGrid1.SelectedObject
+                       grid("CuloareCarteText").SetValue(bag, Color.FromArgb(200, 10, 20))
+                       grid("FontCarte").SetValue(bag, New Font("Tahoma", 12, FontStyle.Italic))
+                       CType(dialog, frmSetariCarte).Button1.PerformClick()
+                       CType(dialog, frmSetariCarte).Button1.PerformClick()
+                   End Sub)
+        Check(DLookUp("COUNT(*)", "tblAlteSetariCarte", "NrForma=0").ToString = "2" AndAlso DLookUp("COUNT(*)", "tblAlteSetariCarte", "NrForma<>0").ToString = "0", "rows saved")
+        Check(DLookUp("Valoare", "QAlteSetariCarte", "NrForma=0 AND NumeSetare='CuloareCarteText'").ToString = "200;10;20", "colour saved")
+        Check(reader.RichTextBox1.ForeColor.ToArgb = Color.FromArgb(200, 10, 20).ToArgb AndAlso reader.RichTextBox1.Font.Italic AndAlso reader.RichTextBox1.Font.SizeInPoints = 12, "reader not reformatted")
+        Check(other.RichTextBox1.ForeColor.ToArgb = Color.FromArgb(0, 0, 128).ToArgb AndAlso Not other.RichTextBox1.Font.Italic, "the other reader changed")
+        reader.Close()
+        Dim later As frmBiblia = OpenReader(main)
+        Check(later.numarForma = 0 AndAlso later.RichTextBox1.ForeColor.ToArgb = Color.FromArgb(200, 10, 20).ToArgb AndAlso later.RichTextBox1.Font.Italic, "a later reader in the slot")
+        WithDialog(Sub() later.FontToolStripMenuItem.PerformClick(),
+                   Sub(dialog) Check(Setting(dialog, "FontCarte").Italic, "the dialog reopened"))
     End Sub
 
     Sub WindowLayout()
