@@ -1,5 +1,4 @@
 ' The jobs of BIBLIA, run through its forms as the program joins them. Prints "N passed, N failed".
-Imports BIBLIA
 
 Module Tests
     Private Passed, Failed As Integer
