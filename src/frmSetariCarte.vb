@@ -22,92 +22,98 @@ Public Class frmSetariCarte
         Dim cn As OleDb.OleDbConnection = New OleDb.OleDbConnection(modFunctiiAccess.strConnection)
         cn.Open()
         Dim cmd1 As OleDb.OleDbCommand = New OleDb.OleDbCommand("SELECT * FROM tblAlteSetari WHERE TipSetare='Carte'", cn)
-        Dim rst1 As OleDb.OleDbDataReader = cmd1.ExecuteReader
-        Dim UITypeEditor, TypeConverter As System.Type
-        Dim NewFont As Font
-        Dim FS As FontStyle
-        While rst1.Read
-            ' A value saved for this window overrides the default in tblAlteSetari.Valoare; an
-            ' empty result falls back to that default below.
-            Vals = DLookUp("Valoare", "QAlteSetariCarte", "NrForma=" & Me.FCB.numarForma & " AND ID_Setare=" & rst1("ID_Setare"))
-            Dim myTypeString As String = rst1("TipData").ToString
-            If myTypeString = "" Then myTypeString = "String"
-            Cat = rst1("Categorie").ToString
-            If Cat = "" Then Cat = "Misc"
-            UITypeEditor = Nothing ' Type UITypeEditor nu semnaleaza eroare
-            TypeConverter = Nothing
-            Select Case myTypeString
-                Case "Color"
-                    iType = GetType(System.Drawing.Color)
-                    If Not Vals.ToString = "" Then
-                        ' Colours are stored as "R;G;B", so "255;0;0" gives pure red.
-                        Dim vR As Integer = Vals.Split(";")(0)
-                        Dim vG As Integer = Vals.Split(";")(1)
-                        Dim vB As Integer = Vals.Split(";")(2)
-                        ValPG = Color.FromArgb(vR, vG, vB)
-                    Else
-                        Vals = rst1("Valoare").ToString
-                        Dim vR As Integer = Vals.Split(";")(0)
-                        Dim vG As Integer = Vals.Split(";")(1)
-                        Dim vB As Integer = Vals.Split(";")(2)
-                        ValPG = Color.FromArgb(vR, vG, vB)
-                    End If
-                Case "Date"
-                    iType = GetType(System.DateTime)
-                    ValPG = rst1("Valoare").ToString
-                Case "Font"
-                    iType = GetType(System.Drawing.Font)
-                    If Not Vals.ToString = "" Then
-                        FS = New FontStyle
-                        ' Fonts are stored as "Name;Size;Bold;Italic;Strikeout;Underline" with "1"
-                        ' or "0" flags, so "Arial;12;1;0;0;0" gives Arial 12pt bold.
-                        If Vals.Split(";")(2) = "1" Then FS = FS Or System.Drawing.FontStyle.Bold
-                        If Vals.Split(";")(3) = "1" Then FS = FS Or System.Drawing.FontStyle.Italic
-                        If Vals.Split(";")(4) = "1" Then FS = FS Or System.Drawing.FontStyle.Strikeout
-                        If Vals.Split(";")(5) = "1" Then FS = FS Or System.Drawing.FontStyle.Underline
-                        NewFont = New System.Drawing.Font(Vals.Split(";")(0).ToString, Vals.Split(";")(1), FS)
-                        ValPG = NewFont
-                    Else
-                        Vals = rst1("Valoare").ToString
-                        FS = New FontStyle
-                        If Vals.Split(";")(2) = "1" Then FS = FS Or System.Drawing.FontStyle.Bold
-                        If Vals.Split(";")(3) = "1" Then FS = FS Or System.Drawing.FontStyle.Italic
-                        If Vals.Split(";")(4) = "1" Then FS = FS Or System.Drawing.FontStyle.Strikeout
-                        If Vals.Split(";")(5) = "1" Then FS = FS Or System.Drawing.FontStyle.Underline
-                        NewFont = New System.Drawing.Font(Vals.Split(";")(0).ToString, Vals.Split(";")(1), FS)
-                        ValPG = NewFont
-                    End If
-                Case "String"
+        Try
+            Dim rst1 As OleDb.OleDbDataReader = cmd1.ExecuteReader
+            Dim UITypeEditor, TypeConverter As System.Type
+            Dim NewFont As Font
+            Dim FS As FontStyle
+            While rst1.Read
+                ' A value saved for this window overrides the default in tblAlteSetari.Valoare; an
+                ' empty result falls back to that default: in sValoare, and in the Else branches for colours and fonts.
+                Vals = DLookUp("Valoare", "QAlteSetariCarte", "NrForma=" & Me.FCB.numarForma & " AND ID_Setare=" & rst1("ID_Setare"))
+                Dim sValoare As String = IIf(Vals.ToString = "", rst1("Valoare"), Vals).ToString
+                Dim myTypeString As String = rst1("TipData").ToString
+                If myTypeString = "" Then myTypeString = "String"
+                Cat = rst1("Categorie").ToString
+                If Cat = "" Then Cat = "Misc"
+                UITypeEditor = Nothing ' Type UITypeEditor nu semnaleaza eroare
+                TypeConverter = Nothing
+                iType = Nothing
+                ValPG = Nothing
+                Select Case myTypeString
+                    Case "Color"
+                        iType = GetType(System.Drawing.Color)
+                        If Not Vals.ToString = "" Then
+                            ' Colours are stored as "R;G;B", so "255;0;0" gives pure red.
+                            Dim vR As Integer = Vals.Split(";")(0)
+                            Dim vG As Integer = Vals.Split(";")(1)
+                            Dim vB As Integer = Vals.Split(";")(2)
+                            ValPG = Color.FromArgb(vR, vG, vB)
+                        Else
+                            Vals = rst1("Valoare").ToString
+                            Dim vR As Integer = Vals.Split(";")(0)
+                            Dim vG As Integer = Vals.Split(";")(1)
+                            Dim vB As Integer = Vals.Split(";")(2)
+                            ValPG = Color.FromArgb(vR, vG, vB)
+                        End If
+                    Case "Date"
+                        iType = GetType(System.DateTime)
+                        If Not sValoare = "" Then ValPG = CDate(sValoare)
+                    Case "Font"
+                        iType = GetType(System.Drawing.Font)
+                        If Not Vals.ToString = "" Then
+                            FS = New FontStyle
+                            ' Fonts are stored as "Name;Size;Bold;Italic;Strikeout;Underline" with "1"
+                            ' or "0" flags, so "Arial;12;1;0;0;0" gives Arial 12pt bold.
+                            If Vals.Split(";")(2) = "1" Then FS = FS Or System.Drawing.FontStyle.Bold
+                            If Vals.Split(";")(3) = "1" Then FS = FS Or System.Drawing.FontStyle.Italic
+                            If Vals.Split(";")(4) = "1" Then FS = FS Or System.Drawing.FontStyle.Strikeout
+                            If Vals.Split(";")(5) = "1" Then FS = FS Or System.Drawing.FontStyle.Underline
+                            NewFont = New System.Drawing.Font(Vals.Split(";")(0).ToString, Vals.Split(";")(1), FS)
+                            ValPG = NewFont
+                        Else
+                            Vals = rst1("Valoare").ToString
+                            FS = New FontStyle
+                            If Vals.Split(";")(2) = "1" Then FS = FS Or System.Drawing.FontStyle.Bold
+                            If Vals.Split(";")(3) = "1" Then FS = FS Or System.Drawing.FontStyle.Italic
+                            If Vals.Split(";")(4) = "1" Then FS = FS Or System.Drawing.FontStyle.Strikeout
+                            If Vals.Split(";")(5) = "1" Then FS = FS Or System.Drawing.FontStyle.Underline
+                            NewFont = New System.Drawing.Font(Vals.Split(";")(0).ToString, Vals.Split(";")(1), FS)
+                            ValPG = NewFont
+                        End If
+                    Case "String"
+                        iType = GetType(String)
+                        ValPG = sValoare
+                    Case "Boolean"
+                        iType = GetType(Boolean)
+                        ValPG = CType(sValoare, Boolean)
+                    Case "Integer"
+                        iType = GetType(Int32)
+                        ValPG = CType(sValoare, Integer)
+                    Case "Curency"
+                        iType = GetType(Double)
+                        If Not sValoare = "" Then ValPG = CDbl(sValoare)
+                        TypeConverter = GetType(CurrencyConverter)
+                End Select
+                If IsNothing(iType) Then
                     iType = GetType(String)
-                    ValPG = rst1("Valoare").ToString
-                Case "Boolean"
-                    iType = GetType(Boolean)
-                    ValPG = CType(rst1("Valoare").ToString, Boolean)
-                Case "Integer"
-                    iType = GetType(Int32)
-                    ValPG = CType(rst1("Valoare").ToString, Integer)
-                Case "Curency"
-                    iType = GetType(Double)
-                    If Not rst1("Valoare").ToString = "" Then ValPG = CDbl(rst1("Valoare").ToString)
-                    TypeConverter = GetType(CurrencyConverter)
-            End Select
-            If IsNothing(iType) Then
-                iType = GetType(String)
-                ValPG = rst1("Valoare").ToString
-            End If
-            If IsNothing(UITypeEditor) = False Then
-                Me.MyOwnClassBag.Properties.Add(New PropertySpec(rst1("NumeSetare").ToString, iType, Cat, rst1("Descriere").ToString, ValPG, UITypeEditor, TypeConverter))
-            ElseIf IsNothing(TypeConverter) = True Then
-                Me.MyOwnClassBag.Properties.Add(New PropertySpec(rst1("NumeSetare").ToString, iType, Cat, rst1("Descriere").ToString, ValPG))
-            Else
-                Me.MyOwnClassBag.Properties.Add(New PropertySpec(rst1("NumeSetare").ToString, iType, Cat, rst1("Descriere").ToString, ValPG, UITypeEditor, TypeConverter))
-            End If
-            ' The loaded value is also the spec's DefaultValue, which lets the save step write
-            ' only values changed since loading.
-            Me.MyOwnClassBag(rst1("NumeSetare").ToString) = ValPG
-        End While
-        cmd1.Dispose()
-        cn.Close()
+                    ValPG = sValoare
+                End If
+                If IsNothing(UITypeEditor) = False Then
+                    Me.MyOwnClassBag.Properties.Add(New PropertySpec(rst1("NumeSetare").ToString, iType, Cat, rst1("Descriere").ToString, ValPG, UITypeEditor, TypeConverter))
+                ElseIf IsNothing(TypeConverter) = True Then
+                    Me.MyOwnClassBag.Properties.Add(New PropertySpec(rst1("NumeSetare").ToString, iType, Cat, rst1("Descriere").ToString, ValPG))
+                Else
+                    Me.MyOwnClassBag.Properties.Add(New PropertySpec(rst1("NumeSetare").ToString, iType, Cat, rst1("Descriere").ToString, ValPG, UITypeEditor, TypeConverter))
+                End If
+                ' The loaded value is also the spec's DefaultValue, which lets the save step write
+                ' only values changed since loading.
+                Me.MyOwnClassBag(rst1("NumeSetare").ToString) = ValPG
+            End While
+        Finally
+            cmd1.Dispose()
+            cn.Close()
+        End Try
         Me.PropertyGrid1.SelectedObject = MyOwnClassBag
     End Sub
 
@@ -119,7 +125,7 @@ Public Class frmSetariCarte
             vl = MyOwnClassBag(propertySpec.Name)
             ' Unchanged settings are skipped, so they keep their stored row or keep using the
             ' default.
-            If Not vl.Equals(propertySpec.DefaultValue) Then
+            If Not Object.Equals(vl, propertySpec.DefaultValue) Then
                 If vl.GetType.Name = "Color" Then
                     ' This writes the same "R;G;B" layout the loader parses, and the alpha channel
                     ' is not kept.
@@ -144,6 +150,9 @@ Public Class frmSetariCarte
                 If vl.GetType.Name = "Int32" Then
                     Dim myInt As Integer = vl
                     myVal = myInt.ToString
+                End If
+                If vl.GetType.Name = "DateTime" Then
+                    myVal = vl.ToString
                 End If
                 Dim idSetare As Object = DLookUp("ID_Setare", "tblAlteSetari", "NumeSetare='" & propertySpec.Name & "'")
                 ' Deleting before inserting keeps one row per setting and window, so repeated

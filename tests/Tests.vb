@@ -34,7 +34,14 @@ Module Tests
                 f.Close()
             Next
             ExecutSir("DELETE FROM tblAlteSetariCarte")
+            ExecutSir("DELETE FROM tblAlteSetari WHERE ID_Setare > 6")
         End Try
+    End Sub
+
+    ' Settings of the dialog's other types, an empty currency after an integer, and a type it does not know.
+    Sub AddSettingsOfEveryType()
+        ExecutSir("INSERT INTO tblAlteSetari VALUES (7, 'Titlu', 'Biblia', 'Carte', 'String', 'Alte', ''), (8, 'Numerotare', 'True', 'Carte', 'Boolean', 'Alte', ''), " &
+                  "(9, 'Spatii', '8', 'Carte', 'Integer', 'Alte', ''), (10, 'Pret', '', 'Carte', 'Curency', 'Alte', ''), (11, 'Nota', 'x', 'Carte', 'Memo', 'Alte', ''), (12, 'Data', '2008-01-01', 'Carte', 'Date', 'Alte', '')")
     End Sub
 
     Sub Check(ByVal condition As Boolean, ByVal what As String)
@@ -210,14 +217,15 @@ Module Tests
     End Function
 
     Sub SettingsDialog()
-        ExecutSir("INSERT INTO tblAlteSetariCarte VALUES (2, 1, '255;0;0'), (1, 0, '255;0;0')")
+        AddSettingsOfEveryType()
+        ExecutSir("INSERT INTO tblAlteSetariCarte VALUES (2, 1, '255;0;0'), (1, 0, '255;0;0'), (7, 1, 'Geneza'), (8, 1, '0'), (9, 1, '4')")
         Dim main As frmStartUp = StartMain()
         OpenReader(main)
         Dim reader As frmBiblia = OpenReader(main)
         WithDialog(Sub() reader.FontToolStripMenuItem.PerformClick(),
                    Sub(dialog)
                        Dim grid As PropertyDescriptorCollection = Settings(dialog)
-                       Check(grid.Count = 6, "rows: " & grid.Count)
+                       Check(grid.Count = 12, "rows: " & grid.Count)
                        Dim colour As PropertyDescriptor = grid("CuloareArboreText")
                        Check(colour.PropertyType Is GetType(Color) AndAlso colour.Category = "Arbore" AndAlso colour.Description = "Culoarea textului din arbore", "colour row")
                        Check(TypeOf colour.GetEditor(GetType(Drawing.Design.UITypeEditor)) Is Drawing.Design.ColorEditor, "colour editor")
@@ -226,12 +234,15 @@ Module Tests
                        Dim font As PropertyDescriptor = grid("FontArbore")
                        Check(font.PropertyType Is GetType(Font) AndAlso TypeOf font.GetEditor(GetType(Drawing.Design.UITypeEditor)) Is Drawing.Design.FontEditor, "font row")
                        Check(Setting(dialog, "FontArbore").Bold AndAlso Setting(dialog, "FontArbore").SizeInPoints = 9, "the default font")
+                       Check(Setting(dialog, "Titlu") = "Geneza" AndAlso Setting(dialog, "Numerotare") = False AndAlso Setting(dialog, "Spatii") = 4, "the window's saved text, yes/no and number")
+                       Check(Setting(dialog, "Pret") Is Nothing AndAlso grid("Nota").PropertyType Is GetType(String) AndAlso Setting(dialog, "Nota") = "x", "a row took the previous row's type or value")
                        CType(dialog, frmSetariCarte).Button2.PerformClick()
                        Check(Not dialog.Visible, "Renunta left the dialog open")
                    End Sub)
     End Sub
 
     Sub SaveSettings()
+        AddSettingsOfEveryType()
         Dim main As frmStartUp = StartMain()
         Dim reader As frmBiblia = OpenReader(main)
         Dim other As frmBiblia = OpenReader(main)
@@ -241,18 +252,20 @@ Module Tests
                        Dim bag As Object = CType(dialog, frmSetariCarte).PropertyGrid1.SelectedObject
                        grid("CuloareCarteText").SetValue(bag, Color.FromArgb(200, 10, 20))
                        grid("FontCarte").SetValue(bag, New Font("Tahoma", 12, FontStyle.Italic))
+                       grid("Data").SetValue(bag, New DateTime(2009, 3, 4))
                        CType(dialog, frmSetariCarte).Button1.PerformClick()
                        CType(dialog, frmSetariCarte).Button1.PerformClick()
                    End Sub)
-        Check(DLookUp("COUNT(*)", "tblAlteSetariCarte", "NrForma=0").ToString = "2" AndAlso DLookUp("COUNT(*)", "tblAlteSetariCarte", "NrForma<>0").ToString = "0", "rows saved")
+        Check(DLookUp("COUNT(*)", "tblAlteSetariCarte", "NrForma=0").ToString = "3" AndAlso DLookUp("COUNT(*)", "tblAlteSetariCarte", "NrForma<>0").ToString = "0", "rows saved")
         Check(DLookUp("Valoare", "QAlteSetariCarte", "NrForma=0 AND NumeSetare='CuloareCarteText'").ToString = "200;10;20", "colour saved")
+        Check(CDate(DLookUp("Valoare", "QAlteSetariCarte", "NrForma=0 AND NumeSetare='Data'")) = New DateTime(2009, 3, 4), "date saved")
         Check(reader.RichTextBox1.ForeColor.ToArgb = Color.FromArgb(200, 10, 20).ToArgb AndAlso reader.RichTextBox1.Font.Italic AndAlso reader.RichTextBox1.Font.SizeInPoints = 12, "reader not reformatted")
         Check(other.RichTextBox1.ForeColor.ToArgb = Color.FromArgb(0, 0, 128).ToArgb AndAlso Not other.RichTextBox1.Font.Italic, "the other reader changed")
         reader.Close()
         Dim later As frmBiblia = OpenReader(main)
         Check(later.numarForma = 0 AndAlso later.RichTextBox1.ForeColor.ToArgb = Color.FromArgb(200, 10, 20).ToArgb AndAlso later.RichTextBox1.Font.Italic, "a later reader in the slot")
         WithDialog(Sub() later.FontToolStripMenuItem.PerformClick(),
-                   Sub(dialog) Check(Setting(dialog, "FontCarte").Italic, "the dialog reopened"))
+                   Sub(dialog) Check(Setting(dialog, "FontCarte").Italic AndAlso Setting(dialog, "Data") = New DateTime(2009, 3, 4), "the dialog reopened"))
     End Sub
 
     Sub WindowLayout()
