@@ -7,7 +7,7 @@ Public Class frmBiblia
         ' them.
         FSU.NrFormeDeschise = FSU.NrFormeDeschise - 1
 
-        Facturare(numarForma) = False
+        FormaDeschisa(numarForma) = False
     End Sub
 
     Private Sub frmBiblia_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -44,16 +44,16 @@ Public Class frmStartUp
         If NrFormeDeschise < 6 Then
             For I As Byte = 0 To 5
                 ' Takes the first free slot, so a slot freed earlier is reused before higher ones.
-                If Facturare(I) = False Then
+                If FormaDeschisa(I) = False Then
                     NrFormeDeschise += 1
-                    NewFacturare(I) = New frmBiblia
+                    FormeBiblia(I) = New frmBiblia
                     ' The slot is marked taken before Show, so a later click moves on to the next
                     ' free slot.
-                    Facturare(I) = True
-                    NewFacturare(I).numarForma = I
-                    NewFacturare(I).MdiParent = Me
-                    NewFacturare(I).FSU = Me
-                    NewFacturare(I).Show()
+                    FormaDeschisa(I) = True
+                    FormeBiblia(I).numarForma = I
+                    FormeBiblia(I).MdiParent = Me
+                    FormeBiblia(I).FSU = Me
+                    FormeBiblia(I).Show()
                     Exit For
                 End If
             Next

@@ -1,8 +1,8 @@
 Module modFunctiiAccess
     Public strConnection As String
     ' The six reader slots: taken or free, and the reader that holds each one.
-    Public Facturare(0 To 5) As Boolean
-    Public NewFacturare(0 To 5) As frmBiblia
+    Public FormaDeschisa(0 To 5) As Boolean
+    Public FormeBiblia(0 To 5) As frmBiblia
 
     Sub SetConnection(ByVal path As String)
         strConnection = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & System.IO.Path.Combine(path, "Biblia.mdb")

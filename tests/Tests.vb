@@ -118,16 +118,16 @@ Module Tests
         Next
         Check(main.MdiChildren.Length = 6 AndAlso main.NrFormeDeschise = 6, "six readers")
         For i As Integer = 0 To 5
-            Check(Facturare(i) AndAlso NewFacturare(i).numarForma = i AndAlso NewFacturare(i).MdiParent Is main, "slot " & i)
+            Check(FormaDeschisa(i) AndAlso FormeBiblia(i).numarForma = i AndAlso FormeBiblia(i).MdiParent Is main, "slot " & i)
         Next
         WithDialog(Sub() main.ToolStripButton1.PerformClick(),
                    Sub(box) Check(box.Text = "Biblia" AndAlso Not TypeOf box Is frmBiblia, "the refusal"))
         Check(main.MdiChildren.Length = 6, "a seventh reader opened")
-        NewFacturare(2).Close()
+        FormeBiblia(2).Close()
         Application.DoEvents()
-        Check(Not Facturare(2) AndAlso main.NrFormeDeschise = 5, "closing frees the slot")
+        Check(Not FormaDeschisa(2) AndAlso main.NrFormeDeschise = 5, "closing frees the slot")
         Dim again As frmBiblia = OpenReader(main)
-        Check(again.numarForma = 2 AndAlso NewFacturare(2) Is again AndAlso main.NrFormeDeschise = 6, "freed slot reused")
+        Check(again.numarForma = 2 AndAlso FormeBiblia(2) Is again AndAlso main.NrFormeDeschise = 6, "freed slot reused")
     End Sub
 
     Sub ReaderTreeAndFormatting()
