@@ -285,7 +285,7 @@ Public Class frmBiblia
     End Function
 
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBNext.Click
+    Private Sub TSBNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBNext.Click
         If Not IsNothing(Me.TreeView1.SelectedNode) Then
             ' A testament or book is expanded first so that NextVisibleNode is its first child
             ' rather than its next sibling.
@@ -303,7 +303,7 @@ Public Class frmBiblia
 
     End Sub
 
-    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBPrevious.Click
+    Private Sub TSBPrevious_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSBPrevious.Click
         Try
             If Not IsNothing(Me.TreeView1.SelectedNode) Then
                 If Me.TreeView1.SelectedNode.Level = 0 Then
