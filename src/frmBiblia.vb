@@ -53,8 +53,6 @@ Public Class frmBiblia
         End If
 
 
-        Dim fontNou As Font
-
         culoare = modFunctiiAccess.DLookUp("Valoare", "QAlteSetariCarte", "NumeSetare='FontCarte' AND NrForma=" & numarForma)
         If culoare.ToString = "" Then culoare = modFunctiiAccess.DLookUp("Valoare", "tblAlteSetari", "NumeSetare='FontCarte'")
 
@@ -67,8 +65,7 @@ Public Class frmBiblia
             If culoare.Split(";")(3) = "1" Then styleFont = styleFont Or FontStyle.Italic
             If culoare.Split(";")(4) = "1" Then styleFont = styleFont Or FontStyle.Strikeout
             If culoare.Split(";")(5) = "1" Then styleFont = styleFont Or FontStyle.Underline
-            fontNou = New Font(culoare.Split(";")(0).ToString, culoare.Split(";")(1), styleFont)
-            Me.RichTextBox1.Font = fontNou
+            Me.RichTextBox1.Font = New Font(culoare.Split(";")(0).ToString, culoare.Split(";")(1), styleFont)
         End If
 
         culoare = modFunctiiAccess.DLookUp("Valoare", "QAlteSetariCarte", "NumeSetare='FontArbore' AND NrForma=" & numarForma)
@@ -79,8 +76,7 @@ Public Class frmBiblia
             If culoare.Split(";")(3) = "1" Then style = style Or FontStyle.Italic
             If culoare.Split(";")(4) = "1" Then style = style Or FontStyle.Strikeout
             If culoare.Split(";")(5) = "1" Then style = style Or FontStyle.Underline
-            Dim fontNou2 As New Font(culoare.Split(";")(0).ToString, culoare.Split(";")(1), style)
-            Me.TreeView1.Font = fontNou2
+            Me.TreeView1.Font = New Font(culoare.Split(";")(0).ToString, culoare.Split(";")(1), style)
         End If
     End Sub
 
@@ -154,8 +150,6 @@ Public Class frmBiblia
 
         Dim sSQLStatement As String = Nothing
 
-        Dim nodesCount As Integer
-
         Dim tn As TreeNode
 
         conn = New OleDb.OleDbConnection(modFunctiiAccess.strConnection)
@@ -172,7 +166,7 @@ Public Class frmBiblia
                 tn.ImageIndex = 7
                 tn.SelectedImageIndex = 8
                 tn.Text = "Capitolul " & i
-                nodesCount = tv.Nodes.Add(tn)
+                tv.Nodes.Add(tn)
 
             Next
 
@@ -239,7 +233,7 @@ Public Class frmBiblia
         While dr.Read
 
             Dim txt As String = Decriptez(dr("Continut1"), dr("Capitol"), dr("Numar_Verset"))
-            txt = txt.Replace(Chr(10), " ")
+            txt = txt.Replace(vbLf, " ")
 
             ' The &1 to &8 markers stored in the text become Romanian diacritics.
             txt = txt.Replace("&1", "ş")

@@ -25,7 +25,6 @@ Public Class frmSetariCarte
         Try
             Dim rst1 As OleDb.OleDbDataReader = cmd1.ExecuteReader
             Dim UITypeEditor, TypeConverter As System.Type
-            Dim NewFont As Font
             Dim FS As FontStyle
             While rst1.Read
                 ' A value saved for this window overrides the default in tblAlteSetari.Valoare; an
@@ -69,8 +68,7 @@ Public Class frmSetariCarte
                             If Vals.Split(";")(3) = "1" Then FS = FS Or System.Drawing.FontStyle.Italic
                             If Vals.Split(";")(4) = "1" Then FS = FS Or System.Drawing.FontStyle.Strikeout
                             If Vals.Split(";")(5) = "1" Then FS = FS Or System.Drawing.FontStyle.Underline
-                            NewFont = New System.Drawing.Font(Vals.Split(";")(0).ToString, Vals.Split(";")(1), FS)
-                            ValPG = NewFont
+                            ValPG = New System.Drawing.Font(Vals.Split(";")(0).ToString, Vals.Split(";")(1), FS)
                         Else
                             Vals = rst1("Valoare").ToString
                             FS = New FontStyle
@@ -78,8 +76,7 @@ Public Class frmSetariCarte
                             If Vals.Split(";")(3) = "1" Then FS = FS Or System.Drawing.FontStyle.Italic
                             If Vals.Split(";")(4) = "1" Then FS = FS Or System.Drawing.FontStyle.Strikeout
                             If Vals.Split(";")(5) = "1" Then FS = FS Or System.Drawing.FontStyle.Underline
-                            NewFont = New System.Drawing.Font(Vals.Split(";")(0).ToString, Vals.Split(";")(1), FS)
-                            ValPG = NewFont
+                            ValPG = New System.Drawing.Font(Vals.Split(";")(0).ToString, Vals.Split(";")(1), FS)
                         End If
                     Case "String"
                         iType = GetType(String)
@@ -121,7 +118,7 @@ Public Class frmSetariCarte
         Dim myVal As String
         Dim vl As Object
         For iP As Integer = 0 To Me.MyOwnClassBag.Properties.Count - 1
-            Dim propertySpec As PropertySpec = CType(Me.MyOwnClassBag.Properties.Item(iP), PropertySpec)
+            Dim propertySpec As PropertySpec = Me.MyOwnClassBag.Properties.Item(iP)
             vl = MyOwnClassBag(propertySpec.Name)
             ' Unchanged settings are skipped, so they keep their stored row or keep using the
             ' default.
@@ -144,12 +141,10 @@ Public Class frmSetariCarte
                     myVal = IIf(vl = True, "1", "0")
                 End If
                 If vl.GetType.Name = "Double" Then
-                    Dim myDouble As Double = vl
-                    myVal = myDouble.ToString
+                    myVal = vl.ToString
                 End If
                 If vl.GetType.Name = "Int32" Then
-                    Dim myInt As Integer = vl
-                    myVal = myInt.ToString
+                    myVal = vl.ToString
                 End If
                 If vl.GetType.Name = "DateTime" Then
                     myVal = vl.ToString
