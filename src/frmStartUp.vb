@@ -2,11 +2,11 @@ Public Class frmStartUp
     Public NrFormeDeschise As Integer
     Private Sub BibliaToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BibliaToolStripMenuItem1.Click
         'Biblia
-        Dim CDF As New frmBiblia
+        Dim frmB As New frmBiblia
         ' Opens a reader outside the slot array and counter, so it is not held to the limit of
         ' six.
-        CDF.MdiParent = Me
-        CDF.Show()
+        frmB.MdiParent = Me
+        frmB.Show()
     End Sub
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         ' The toolbar button goes through the six-slot path, so it obeys the limit.
